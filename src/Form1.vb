@@ -98,10 +98,10 @@ Public Class Form1
         formplayarea.Buttonyes.Visible = False
         formplayarea.Buttonno.Visible = False
 
-        ' Four columns with five equal gaps, sized from this menu form's width. A width of 240 and
+        ' Four columns with five equal gaps, sized from the play area's width. A width of 240 and
         ' cards 42 wide give a gap of (240 - 168) / 5 = 14, so columns start at 14, 70, 126 and
         ' 182.
-        formplayarea.PictureBoxcol1_1.Left = (Me.Width - (formplayarea.PictureBoxcol1_1.Width * 4)) / 5
+        formplayarea.PictureBoxcol1_1.Left = (formplayarea.Width - (formplayarea.PictureBoxcol1_1.Width * 4)) / 5
         formplayarea.PictureBoxcol1_2.Left = formplayarea.PictureBoxcol1_1.Left
         formplayarea.PictureBoxcol1_3.Left = formplayarea.PictureBoxcol1_1.Left
         formplayarea.PictureBoxcol1_4.Left = formplayarea.PictureBoxcol1_1.Left

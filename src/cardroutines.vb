@@ -911,7 +911,7 @@ Module cardroutines
                                     Next
                                     formplayarea.PictureBoxbackground.Left = 0
                                     formplayarea.Update()
-                                    ps = PlaySound("\windows\ew21nextlevel", Nothing, 1)
+                                    ps = PlaySound("\windows\ew21finallevel", Nothing, 1)
                                     For n As Short = 1 To 50
                                         formplayarea.PictureBoxstatus.Top = formplayarea.PictureBoxstatus.Top - 3
                                         formplayarea.Update()
@@ -945,7 +945,7 @@ Module cardroutines
                                         Next
                                         formplayarea.PictureBoxbackground.Left = 0
                                         formplayarea.Update()
-                                        ps = PlaySound("\windows\ew21finallevel", Nothing, 1)
+                                        ps = PlaySound("\windows\ew21nextlevel", Nothing, 1)
                                         For n As Short = 1 To 50
                                             formplayarea.PictureBoxstatus.Top = formplayarea.PictureBoxstatus.Top - 3
                                             formplayarea.Update()

@@ -1988,7 +1988,6 @@ Public Class formplayarea
         ' After a quit while paused, pauseflag is cleared and the menu text reset. Otherwise the
         ' next game would start with every slot handler ignoring clicks.
         If pauseflag = 1 Then
-            Timer1.Enabled = True
             MenuItempause.Text = "   Pause"
             pauseflag = 0
         End If
@@ -2025,6 +2024,18 @@ Public Class formplayarea
 
 
     End Sub
+
+    ''' <summary>
+    ''' On the desktop the arrow keys and Enter are dialog keys, which move the focus to a button or
+    ''' click it before KeyPreview is asked. They are passed on, so formplayarea_KeyDown gets them
+    ''' as it did on the device.
+    ''' </summary>
+    Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
+        If keyData = Keys.Left Or keyData = Keys.Up Or keyData = Keys.Down Or keyData = Keys.Right Or keyData = Keys.Enter Then
+            Return False
+        End If
+        Return MyBase.ProcessDialogKey(keyData)
+    End Function
 
     ''' <summary>
     ''' KeyPreview is set in the designer, so the form gets arrow keys and Enter before any focused
