@@ -32,7 +32,7 @@ Partial Public Class Congrats
         '
         Me.Button1.Location = New System.Drawing.Point(84, 150)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(72, 20)
+        Me.Button1.Size = New System.Drawing.Size(72, 24)
         Me.Button1.TabIndex = 0
         Me.Button1.Text = "OK"
         '
