@@ -1825,12 +1825,6 @@ Public Class formplayarea
         End If
 
 
-        ' gameover() runs on the tick that reaches 0, and the level checks below still run on that
-        ' same tick.
-        If timeleft = 0 Then
-            gameover()
-        End If
-
         ' These are separate If blocks, not ElseIf. If a levelN() call moves level on and sets a
         ' nextlevelscore the current score already meets, the next block fires in the same tick.
         If level = 1 And score >= nextlevelscore Then
@@ -1893,6 +1887,12 @@ Public Class formplayarea
         ' further levelN().
         If level = 15 And score >= nextlevelscore Then
             finallevel()
+        End If
+
+        ' gameover() runs after the level checks, so a target met in the last second moves to the
+        ' next level, whose new time stops the game ending on this tick.
+        If timeleft = 0 Then
+            gameover()
         End If
 
     End Sub

@@ -128,6 +128,13 @@ Public Class JobTests
         Assert.Equal(16, level)
         Assert.Equal("Congrats !", play.Text)
         Assert.False(play.Buttonnextlevel.Visible)
+        StartGame()
+        score = 500
+        timeleft = 1
+        Tick(play.Timer1)
+        Assert.Equal(2, level)
+        Assert.True(play.Visible)
+        Assert.False(play.Buttonyes.Visible)
     End Sub
 
     <Fact>
