@@ -18,7 +18,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, dispcardpointx, dispcardpointy As Short
-            Dim ps As IntPtr
 
             ' PictureBoxcopy is a shared sprite. Its resting position, (121,208) in the designer,
             ' is saved here and restored after the slide, so it goes back there hidden.
@@ -33,7 +32,7 @@ Public Class formplayarea
             ' penalty.
             Buttonpassscore.Visible = True
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             ' Ten steps of 3 px move the copy 30 px left, from x 116 at the card back to x 86.
             ' Me.Update() repaints at each step because the loop holds the UI thread; without it,
@@ -76,7 +75,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, xstepsize, ystepsize, xgap, ygap, wherex, wherey As Short
-            Dim ps As IntPtr
 
             wherex = PictureBoxdispcard.Location.X  'store current pos
             wherey = PictureBoxdispcard.Location.Y
@@ -92,7 +90,7 @@ Public Class formplayarea
             xstepsize = xgap / 10  'work-out what each step has be
             ystepsize = ygap / 10
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             For k = 1 To 10  'start loop 1-10
 
@@ -146,7 +144,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, xstepsize, ystepsize, xgap, ygap, wherex, wherey As Short
-            Dim ps As IntPtr
 
             wherex = PictureBoxdispcard.Location.X  'store current pos
             wherey = PictureBoxdispcard.Location.Y
@@ -157,7 +154,7 @@ Public Class formplayarea
             xstepsize = xgap / 10  'work-out what each step has be
             ystepsize = ygap / 10
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             For k = 1 To 10  'start loop 1-10
 
@@ -251,7 +248,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, xstepsize, ystepsize, xgap, ygap, wherex, wherey As Short
-            Dim ps As IntPtr
 
             wherex = PictureBoxdispcard.Location.X  'store current pos
             wherey = PictureBoxdispcard.Location.Y
@@ -262,7 +258,7 @@ Public Class formplayarea
             xstepsize = xgap / 10  'work-out what each step has be
             ystepsize = ygap / 10
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             For k = 1 To 10  'start loop 1-10
 
@@ -336,7 +332,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, xstepsize, ystepsize, xgap, ygap, wherex, wherey As Short
-            Dim ps As IntPtr
 
             wherex = PictureBoxdispcard.Location.X  'store current pos
             wherey = PictureBoxdispcard.Location.Y
@@ -347,7 +342,7 @@ Public Class formplayarea
             xstepsize = xgap / 10  'work-out what each step has be
             ystepsize = ygap / 10
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             For k = 1 To 10  'start loop 1-10
 
@@ -421,7 +416,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, xstepsize, ystepsize, xgap, ygap, wherex, wherey As Short
-            Dim ps As IntPtr
 
             wherex = PictureBoxdispcard.Location.X  'store current pos
             wherey = PictureBoxdispcard.Location.Y
@@ -432,7 +426,7 @@ Public Class formplayarea
             xstepsize = xgap / 10  'work-out what each step has be
             ystepsize = ygap / 10
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             For k = 1 To 10  'start loop 1-10
 
@@ -530,7 +524,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, xstepsize, ystepsize, xgap, ygap, wherex, wherey As Short
-            Dim ps As IntPtr
 
             wherex = PictureBoxdispcard.Location.X  'store current pos
             wherey = PictureBoxdispcard.Location.Y
@@ -541,7 +534,7 @@ Public Class formplayarea
             xstepsize = xgap / 10  'work-out what each step has be
             ystepsize = ygap / 10
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             For k = 1 To 10  'start loop 1-10
 
@@ -588,7 +581,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, xstepsize, ystepsize, xgap, ygap, wherex, wherey As Short
-            Dim ps As IntPtr
 
             wherex = PictureBoxdispcard.Location.X  'store current pos
             wherey = PictureBoxdispcard.Location.Y
@@ -599,7 +591,7 @@ Public Class formplayarea
             xstepsize = xgap / 10  'work-out what each step has be
             ystepsize = ygap / 10
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             For k = 1 To 10  'start loop 1-10
 
@@ -683,7 +675,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, xstepsize, ystepsize, xgap, ygap, wherex, wherey As Short
-            Dim ps As IntPtr
 
             wherex = PictureBoxdispcard.Location.X  'store current pos
             wherey = PictureBoxdispcard.Location.Y
@@ -694,7 +685,7 @@ Public Class formplayarea
             xstepsize = xgap / 10  'work-out what each step has be
             ystepsize = ygap / 10
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             For k = 1 To 10  'start loop 1-10
 
@@ -767,7 +758,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, xstepsize, ystepsize, xgap, ygap, wherex, wherey As Short
-            Dim ps As IntPtr
 
             wherex = PictureBoxdispcard.Location.X  'store current pos
             wherey = PictureBoxdispcard.Location.Y
@@ -778,7 +768,7 @@ Public Class formplayarea
             xstepsize = xgap / 10  'work-out what each step has be
             ystepsize = ygap / 10
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             For k = 1 To 10  'start loop 1-10
 
@@ -852,7 +842,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, xstepsize, ystepsize, xgap, ygap, wherex, wherey As Short
-            Dim ps As IntPtr
 
             wherex = PictureBoxdispcard.Location.X  'store current pos
             wherey = PictureBoxdispcard.Location.Y
@@ -863,7 +852,7 @@ Public Class formplayarea
             xstepsize = xgap / 10  'work-out what each step has be
             ystepsize = ygap / 10
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             For k = 1 To 10  'start loop 1-10
 
@@ -959,7 +948,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, xstepsize, ystepsize, xgap, ygap, wherex, wherey As Short
-            Dim ps As IntPtr
 
             wherex = PictureBoxdispcard.Location.X  'store current pos
             wherey = PictureBoxdispcard.Location.Y
@@ -970,7 +958,7 @@ Public Class formplayarea
             xstepsize = xgap / 10  'work-out what each step has be
             ystepsize = ygap / 10
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             For k = 1 To 10  'start loop 1-10
 
@@ -1013,7 +1001,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, xstepsize, ystepsize, xgap, ygap, wherex, wherey As Short
-            Dim ps As IntPtr
 
             wherex = PictureBoxdispcard.Location.X  'store current pos
             wherey = PictureBoxdispcard.Location.Y
@@ -1024,7 +1011,7 @@ Public Class formplayarea
             xstepsize = xgap / 10  'work-out what each step has be
             ystepsize = ygap / 10
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             For k = 1 To 10  'start loop 1-10
 
@@ -1109,7 +1096,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, xstepsize, ystepsize, xgap, ygap, wherex, wherey As Short
-            Dim ps As IntPtr
 
             wherex = PictureBoxdispcard.Location.X  'store current pos
             wherey = PictureBoxdispcard.Location.Y
@@ -1120,7 +1106,7 @@ Public Class formplayarea
             xstepsize = xgap / 10  'work-out what each step has be
             ystepsize = ygap / 10
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             For k = 1 To 10  'start loop 1-10
 
@@ -1193,7 +1179,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, xstepsize, ystepsize, xgap, ygap, wherex, wherey As Short
-            Dim ps As IntPtr
 
             wherex = PictureBoxdispcard.Location.X  'store current pos
             wherey = PictureBoxdispcard.Location.Y
@@ -1204,7 +1189,7 @@ Public Class formplayarea
             xstepsize = xgap / 10  'work-out what each step has be
             ystepsize = ygap / 10
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             For k = 1 To 10  'start loop 1-10
 
@@ -1278,7 +1263,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, xstepsize, ystepsize, xgap, ygap, wherex, wherey As Short
-            Dim ps As IntPtr
 
             wherex = PictureBoxdispcard.Location.X  'store current pos
             wherey = PictureBoxdispcard.Location.Y
@@ -1289,7 +1273,7 @@ Public Class formplayarea
             xstepsize = xgap / 10  'work-out what each step has be
             ystepsize = ygap / 10
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             For k = 1 To 10  'start loop 1-10
 
@@ -1384,7 +1368,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, xstepsize, ystepsize, xgap, ygap, wherex, wherey As Short
-            Dim ps As IntPtr
 
             wherex = PictureBoxdispcard.Location.X  'store current pos
             wherey = PictureBoxdispcard.Location.Y
@@ -1395,7 +1378,7 @@ Public Class formplayarea
             xstepsize = xgap / 10  'work-out what each step has be
             ystepsize = ygap / 10
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             For k = 1 To 10  'start loop 1-10
 
@@ -1438,7 +1421,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, xstepsize, ystepsize, xgap, ygap, wherex, wherey As Short
-            Dim ps As IntPtr
 
             wherex = PictureBoxdispcard.Location.X  'store current pos
             wherey = PictureBoxdispcard.Location.Y
@@ -1449,7 +1431,7 @@ Public Class formplayarea
             xstepsize = xgap / 10  'work-out what each step has be
             ystepsize = ygap / 10
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             For k = 1 To 10  'start loop 1-10
 
@@ -1534,7 +1516,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, xstepsize, ystepsize, xgap, ygap, wherex, wherey As Short
-            Dim ps As IntPtr
 
             wherex = PictureBoxdispcard.Location.X  'store current pos
             wherey = PictureBoxdispcard.Location.Y
@@ -1545,7 +1526,7 @@ Public Class formplayarea
             xstepsize = xgap / 10  'work-out what each step has be
             ystepsize = ygap / 10
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             For k = 1 To 10  'start loop 1-10
 
@@ -1618,7 +1599,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, xstepsize, ystepsize, xgap, ygap, wherex, wherey As Short
-            Dim ps As IntPtr
 
             wherex = PictureBoxdispcard.Location.X  'store current pos
             wherey = PictureBoxdispcard.Location.Y
@@ -1629,7 +1609,7 @@ Public Class formplayarea
             xstepsize = xgap / 10  'work-out what each step has be
             ystepsize = ygap / 10
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             For k = 1 To 10  'start loop 1-10
 
@@ -1704,7 +1684,6 @@ Public Class formplayarea
         If pauseflag <> 1 Then
 
             Dim k, xstepsize, ystepsize, xgap, ygap, wherex, wherey As Short
-            Dim ps As IntPtr
 
             wherex = PictureBoxdispcard.Location.X  'store current pos
             wherey = PictureBoxdispcard.Location.Y
@@ -1718,7 +1697,7 @@ Public Class formplayarea
             xstepsize = xgap / 10  'work-out what each step has be
             ystepsize = ygap / 10
 
-            sounds.ps = sounds.playsound("\windows\ew21cardclick", ps, 1)
+            ps = PlaySound("\windows\ew21cardclick", IntPtr.Zero, 1)
 
             For k = 1 To 10  'start loop 1-10
 
