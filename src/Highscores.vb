@@ -20,7 +20,7 @@ Public Class Highscores
 
         ' This centres the panel on the outer width. For example, a width of 240 and a panel of
         ' 234 give Left = 3.
-        Panelhighscore.Left = CInt((Me.Width - Panelhighscore.Width) / 2)
+        Panelhighscore.Left = (Me.Width - Panelhighscore.Width) / 2
 
     End Sub
 
@@ -89,7 +89,7 @@ Public Class Highscores
             End If
             ' The name is stored exactly as typed, even when it is empty.
             sounds.highscores(highscorepos, 1) = TextBoxhighscore.Text
-            sounds.highscores(highscorepos, 2) = CStr(score)
+            sounds.highscores(highscorepos, 2) = score
             savehighscores()
 
             highscoreflag = 0
